@@ -3,7 +3,6 @@ Friend Module SerialComm
     Public Const TOUT_LETTURA_WAIT              As Short = 300  'tempo d'attesa lettura con nWait
     Public Const TOUT_LETTURA_NOWAIT            As Short = 300  'tempo d'attesa lettura senza nWait
 
-    Public Declare Function GetTickCount Lib "kernel32" () As Integer
     Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Public Function StrWord(ByRef Value) As String                  'Carattere in Word

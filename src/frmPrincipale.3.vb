@@ -454,7 +454,7 @@ Partial Friend Class frmPrincipale
                 If strRisposta = "" Then
                     StatComm = 1
                 Else
-                    If Len(strRisposta) = 68 Then
+                    If Len(strRisposta) = 72 Then
                         dblTempSecondi = CDbl("&H" & Mid(strRisposta, 1, 8))
                         dblTempSecondi = dblTempSecondi + CDbl("&H" & Mid(strRisposta, 9, 8))
                         dblTempSecondi = dblTempSecondi + CDbl("&H" & Mid(strRisposta, 17, 8))

@@ -680,10 +680,92 @@ Partial Friend Class frmPrincipale
 
             FlagComm = 0
 
-            SerialComm.PORT_Close()
+            PTerminal.SerialComm.PORT_Close()
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Sets intScalaVolt to the number of the checked optVolt, then redraws the gauge face and the
+    ''' voltage graph labels for it.
+    ''' </summary>
+    Private Sub SetScala()
+        If optVolt0.Checked Then intScalaVolt = 0
+        If optVolt1.Checked Then intScalaVolt = 1
+        If optVolt2.Checked Then intScalaVolt = 2
+        If optVolt3.Checked Then intScalaVolt = 3
+        SetLancetta_1(Volts)
+        DisegnaGrafico1()
+    End Sub
+
+    Private Sub optVolt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optVolt0.CheckedChanged, optVolt1.CheckedChanged, optVolt2.CheckedChanged, optVolt3.CheckedChanged
+        SetScala()
+    End Sub
+
+    Private Sub optPotInt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optPotInt.CheckedChanged
+        RefreshDesktop()
+    End Sub
+
+    Private Sub cmdHours_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHours.Click
+        If FlagComm = 3 Then FlagComm = 9
+    End Sub
+
+    ''' <summary>
+    ''' The menu bar is hidden and its shortcut keys do not fire under Mono, so this shows it and
+    ''' opens the Settings menu.
+    ''' </summary>
+    Private Sub butCFG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCFG.Click
+        MainMenu1.Visible = True
+        _Menu_1.ShowDropDown()
+    End Sub
+
+    Private Sub _MenuFile_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuFile_0.Click
+        Me.Close()
+    End Sub
+
+    Private Sub _MenuHelp_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuHelp_0.Click, butHELP.Click
+        MsgBox(My.Computer.FileSystem.ReadAllText(PathApplicazione & "Help.txt"), MsgBoxStyle.Information, "Help")
+    End Sub
+
+    Private Sub _MenuHelp_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuHelp_1.Click
+        MsgBox(VersioneSoftware, MsgBoxStyle.Information, "About")
+    End Sub
+
+    Private Sub _MenuSettings_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuSettings_0.Click
+        frmPot.ShowDialog()
+    End Sub
+
+    Private Sub _MenuSettings_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuSettings_1.Click
+        frmAPO.ShowDialog()
+    End Sub
+
+    Private Sub _MenuSettings_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuSettings_2.Click
+        frmAdvanced.ShowDialog()
+    End Sub
+
+    Private Sub _MenuSettings_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuSettings_5.Click, Button1.Click
+        frmUFLO.ShowDialog()
+    End Sub
+
+    Private Sub _MenuSettings_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuSettings_3.Click, butCOM.Click
+        frmComPort.ShowDialog()
+    End Sub
+
+    Private Sub _MenuSettings_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _MenuSettings_4.Click, butPWD.Click
+        frmModifyPassword.ShowDialog()
+    End Sub
+
+    Private Sub Upload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Upload.Click
+        GestioneFile.FileManipulation.Open(txtData)
+    End Sub
+
+    Private Sub Download_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Download.Click
+        frmDownload.ShowDialog()
+    End Sub
+
+    Private Sub butEDIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butEDIT.Click
+        GestioneFileDataBase.FileManipulation.Open(txtData)
     End Sub
 
 End Class

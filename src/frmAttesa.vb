@@ -1,0 +1,3 @@
+Public Class frmAttesa
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmComPort
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmDownload
+    Inherits System.Windows.Forms.Form
+End Class

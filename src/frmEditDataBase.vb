@@ -1,0 +1,3 @@
+Public Class frmEditDataBase
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmModifyPassword
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmUpload
+    Inherits System.Windows.Forms.Form
+End Class
