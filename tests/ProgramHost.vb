@@ -1,8 +1,6 @@
 Imports System.Threading
 Imports PTerminal
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' Runs P-Term's own Sub Main once, on its own thread, for the whole test run, with the MSComm
 ''' stand-in pointed at a loopback base of its own. Tests act on the program's forms through UI,
@@ -12,16 +10,20 @@ Imports PTerminal
 Module ProgramHost
     Private MainWindow As Form
 
+    Sub New()
+        Environment.SetEnvironmentVariable("PTERM_COMM", "localhost:48100")
+    End Sub
+
     Public ReadOnly Property Window As frmPrincipale
         Get
             SyncLock GetType(ProgramHost)
                 If MainWindow Is Nothing Then
-                    Environment.SetEnvironmentVariable("PTERM_COMM", "localhost:48100")
                     Dim t As New Thread(AddressOf frmMain.Main)
                     t.IsBackground = True
                     t.SetApartmentState(ApartmentState.STA)
                     t.Start()
-                    WaitUntil(Function() Application.OpenForms.Count > 0 AndAlso TypeOf Application.OpenForms(0) Is frmPrincipale AndAlso Application.OpenForms(0).Visible)
+                    ' Load draws the third graph last.
+                    WaitUntil(Function() Application.OpenForms.Count > 0 AndAlso CType(Application.OpenForms(0), frmPrincipale).picGrafico3.Image IsNot Nothing)
                     MainWindow = Application.OpenForms(0)
                 End If
                 Return CType(MainWindow, frmPrincipale)

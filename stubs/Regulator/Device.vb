@@ -33,6 +33,7 @@ Public Class Device
     Public Sub Start(ByVal comPort As Integer)
         Dim ip As IPAddress = Array.Find(Dns.GetHostAddresses(CommHost()), Function(a) a.AddressFamily = AddressFamily.InterNetwork)
         Listener = New TcpListener(ip, CommTcpPort(comPort))
+        Listener.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
         Listener.Start()
         Dim t As New Thread(AddressOf AcceptClients)
         t.IsBackground = True
@@ -72,8 +73,10 @@ Public Class Device
                         Exit Do
                     End If
                     received.RemoveRange(0, 8)
-                    Dim reply As Byte() = Answer(frame)
+                    Dim served As String = Nothing
+                    Dim reply As Byte() = Answer(frame, served)
                     If reply IsNot Nothing Then stream.Write(reply, 0, reply.Length)
+                    If served IsNot Nothing Then Console.WriteLine(served)
                 Loop
             Loop
         Catch ex As IOException
@@ -82,7 +85,7 @@ Public Class Device
     End Sub
 
     ' The reply to one frame whose CRC is good, or Nothing when the frame is not for this device.
-    Private Function Answer(ByVal frame As Byte()) As Byte()
+    Private Function Answer(ByVal frame As Byte(), ByRef served As String) As Byte()
         Dim address As Integer = frame(2) * 256 + frame(3)
         Dim value As Integer = frame(4) * 256 + frame(5)
         SyncLock Words
@@ -93,11 +96,11 @@ Public Class Device
                     reply.Add(CByte(Words(i) >> 8))
                     reply.Add(CByte(Words(i) And &HFF))
                 Next
-                Console.WriteLine("read " & address & "-" & (address + value - 1))
+                served = "read " & address & "-" & (address + value - 1)
                 Return WithCrc(reply)
             ElseIf frame(1) = 6 AndAlso address < Words.Length Then
                 Words(address) = value
-                Console.WriteLine("write " & address & " = " & value)
+                served = "write " & address & " = " & value
                 Return frame
             End If
         End SyncLock
