@@ -361,7 +361,7 @@ Check:
 
     Function CharByte(ByRef Value) As String                     'Carattere in Byte 
         Dim temp As String
-        If Value = "" Then Value = "0"
+        If CStr(Value) = "" Then Value = "0"
         temp = Hex(Value)
         Select Case Len(temp)
             Case 1 : CharByte = "0" & temp

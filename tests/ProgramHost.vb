@@ -86,15 +86,29 @@ Module ProgramHost
     End Sub
     ''' <summary>Waits for the message box the program shows, closes it and returns its text.</summary>
     Public Function MessageShown() As String
-        Dim box As Form = Nothing
-        WaitUntil(Function()
-                      box = UI(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible))
-                      Return box IsNot Nothing
-                  End Function)
+        Dim box As Form = Shown("MessageBoxForm")
         Return UI(Function()
                       Dim text = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
                       box.Close()
                       Return text
                   End Function)
+    End Function
+
+    ''' <summary>Answers the file dialog the program shows with a path, typed as a user would.</summary>
+    Public Sub ChooseFile(ByVal path As String)
+        Dim dialog As Form = Shown("DialogForm")
+        UI(Sub()
+               dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+               CType(dialog.AcceptButton, Button).PerformClick()
+           End Sub)
+    End Sub
+
+    Private Function Shown(ByVal typeName As String) As Form
+        Dim f As Form = Nothing
+        WaitUntil(Function()
+                      f = UI(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = typeName AndAlso x.Visible))
+                      Return f IsNot Nothing
+                  End Function)
+        Return f
     End Function
 End Module
