@@ -137,6 +137,8 @@ Module frmMain
     Public intCiclicRead4 As Integer
     Public intWordAddress As UInt16
     Public intWordData As UInt16
+    Public Const PasswordKey As String = "pT3rm8Ky"
+    Public Const PasswordFile As String = "Password.dat"
 
     Sub Main()
         VersioneSoftware = "P-Term v. 1.00"
@@ -152,5 +154,30 @@ Module frmMain
             Application.DoEvents()
         End While
     End Sub
+
+    ''' <summary>
+    ''' The Apply rule of the settings dialogs: asks for the password while the user is USER, then is
+    ''' True only for EXPERT with the link up and polling (StatComm = 0, FlagComm = 3).
+    ''' </summary>
+    Public Function ApplyAllowed() As Boolean
+        If Utente = "USER" Then
+            frmPassword.ShowDialog()
+        End If
+        Return Utente = "EXPERT" And StatComm = 0 And FlagComm = 3
+    End Function
+
+    ''' <summary>
+    ''' True when every box holds a whole number that fits a word (0 to 65535); otherwise says which
+    ''' value is refused.
+    ''' </summary>
+    Public Function WordsValid(ByVal ParamArray boxes() As TextBox) As Boolean
+        For Each t As TextBox In boxes
+            If Not UShort.TryParse(t.Text, Nothing) Then
+                MsgBox("Not a valid number (0 to 65535): " & t.Text, MsgBoxStyle.Exclamation)
+                Return False
+            End If
+        Next
+        Return True
+    End Function
 
 End Module

@@ -350,9 +350,9 @@ Partial Friend Class frmPrincipale
                 End If
                 FlagComm = 2
 
-                ' ShowDialog blocks until frmAttesa closes. FlagComm is already 2, so the next
-                ' call reloads the settings.
-                frmAttesa.ShowDialog()
+                ' Show does not block: Mono never fires tmrComm inside its own Tick, so a modal wait
+                ' here would never end. FlagComm is already 2, so the next call reloads the settings.
+                frmAttesa.Show()
 
             Case = 7
 
@@ -600,7 +600,7 @@ Partial Friend Class frmPrincipale
 
                 FlagComm = 2
 
-                frmAttesa.ShowDialog()
+                frmAttesa.Show()
 
             Case = 13
 
@@ -650,7 +650,7 @@ Partial Friend Class frmPrincipale
 
                 FlagComm = 2
 
-                frmAttesa.ShowDialog()
+                frmAttesa.Show()
 
         End Select
     End Sub
