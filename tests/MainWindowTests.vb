@@ -14,22 +14,24 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Connect_ShowsRegulatorValues_ThenDisconnectClosesPort()
         Dim reg = Regulator(1)
+        ' Live words of this test's own, so that nothing left on the screen by another test passes.
+        reg.Words(32) = 1111 : reg.Words(36) = 2000 : reg.Words(37) = 550 : reg.Words(38) = 4
+        reg.Words(45) = 8192 : reg.Words(55) = 10000 : reg.Words(145) = 7200
         Try
-            Connect(1)
+            Connect(reg, 1)
             Dim w = Window
-            WaitUntil(Function() UI(Function() w.lblHours.Text) = "3:34.05")
-            WaitUntil(Function() UI(Function() w.lblVOLT.Text) = "199.2")
+            WaitUntil(Function() UI(Function() w.lblTipo.Text) = "DER1")
+            WaitUntil(Function() UI(Function() w.lblHours.Text) = "2:04.05")
+            WaitUntil(Function() UI(Function() w.lblVOLT.Text) = "173.2")
             Dim firstGraph = UI(Function() w.picGrafico1.Image)
             UI(Sub()
-                   Assert.Equal("50.0", w.lblHertz.Text)
-                   Assert.Equal("16340", w.lblPot1.Text)
+                   Assert.Equal("55.0", w.lblHertz.Text)
+                   Assert.Equal("1111", w.lblPot1.Text)
                    Assert.Equal("32767", w.lblPot4.Text)
-                   Assert.Equal(" 61 %", w.lblAmp.Text)
-                   Assert.Equal(" 50 %", w.lblAmp1.Text)
-                   Assert.Same(w.picLedRosso.Image, w.picLedAlarm2.Image)
-                   Assert.Same(w.picLedGrigio.Image, w.picLedAlarm1.Image)
-                   Assert.Same(w.picLedVerde.Image, w.picLedAlarm8.Image)
-                   Assert.Equal("DER1", w.lblTipo.Text)
+                   Assert.Equal(" 31 %", w.lblAmp.Text)
+                   Assert.Equal(" 25 %", w.lblAmp1.Text)
+                   Assert.Same(w.picLedRosso.Image, w.picLedAlarm3.Image)
+                   Assert.Same(w.picLedGrigio.Image, w.picLedAlarm2.Image)
                    Assert.Equal("Addr: 1", w.lblAddress.Text)
                    Assert.Equal("Disconnect", w.cmdComm.Text)
                End Sub)
@@ -108,7 +110,7 @@ Public Class MainWindowTests
     Public Sub PotDisplayMode_IntRedrawsAtOnce()
         Dim reg = Regulator(2)
         Try
-            Connect(2)
+            Connect(reg, 2)
             Dim w = Window
             UI(Sub() w.optPotPerc.Checked = True)
             WaitUntil(Function() UI(Function() w.lblPot1.Text) = "49 %")
@@ -126,7 +128,7 @@ Public Class MainWindowTests
     Public Sub Hours_ReadAgainOnRequest()
         Dim reg = Regulator(3)
         Try
-            Connect(3)
+            Connect(reg, 3)
             Dim w = Window
             WaitUntil(Function() UI(Function() w.lblHours.Text) = "3:34.05")
             reg.Words(145) += 3600

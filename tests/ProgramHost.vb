@@ -71,14 +71,17 @@ Module ProgramHost
         Return d
     End Function
 
-    ''' <summary>Connects the program to COM n through cmdComm, as a user does, and waits for polling.</summary>
-    Public Sub Connect(ByVal comPort As Integer)
+    ''' <summary>
+    ''' Connects the program to the regulator on COM n through cmdComm, as a user does, and waits
+    ''' until polling has read its status once (a new STAT_2 sends polling once to state 9).
+    ''' </summary>
+    Public Sub Connect(ByVal reg As Regulator.Device, ByVal comPort As Integer)
         UI(Sub()
                frmMain.intComPortSelect = comPort
                frmMain.intComPort = comPort
                Window.cmdComm.PerformClick()
            End Sub)
-        WaitUntil(Function() frmMain.FlagComm = 3)
+        WaitUntil(Function() frmMain.STAT_2_Precedente = reg.Words(38) AndAlso frmMain.FlagComm = 3)
     End Sub
 
     Public Sub Disconnect()

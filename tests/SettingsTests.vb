@@ -9,18 +9,10 @@ Public Class SettingsTests
     Implements IDisposable
     Private Dev As Regulator.Device
 
-    Public Sub New()
-        ' Window is shown before its handle exists, and until then UI runs code on this thread. The
-        ' program also sets the port base the regulator reads.
-        WaitUntil(Function() Window.InvokeRequired)
-    End Sub
-
     Private Function Open(Of T As Form)(ByVal com As Integer, ByVal entry As ToolStripItem) As T
         Dev = Regulator(com)
         Dev.Words(10) = &HA5A5
-        Connect(com)
-        ' Polling turns once to state 9 when it first reads STAT_2 (word 38); Apply acts only in 3.
-        WaitUntil(Function() frmMain.STAT_2_Precedente = Dev.Words(38) AndAlso frmMain.FlagComm = 3)
+        Connect(Dev, com)
         frmMain.Utente = "EXPERT"
         UIAsync(Sub() entry.PerformClick())
         Return Opened(Of T)()
