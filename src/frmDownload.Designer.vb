@@ -1,0 +1,93 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmDownload
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.cmd1 = New System.Windows.Forms.Button
+        Me.cmd2 = New System.Windows.Forms.Button
+        Me.cmd3 = New System.Windows.Forms.Button
+        Me.cmd4 = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'cmd1
+        '
+        Me.cmd1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd1.Location = New System.Drawing.Point(20, 15)
+        Me.cmd1.Name = "cmd1"
+        Me.cmd1.Size = New System.Drawing.Size(200, 29)
+        Me.cmd1.TabIndex = 0
+        Me.cmd1.Text = "All data"
+        Me.cmd1.UseVisualStyleBackColor = True
+        '
+        'cmd2
+        '
+        Me.cmd2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd2.Location = New System.Drawing.Point(20, 55)
+        Me.cmd2.Name = "cmd2"
+        Me.cmd2.Size = New System.Drawing.Size(200, 29)
+        Me.cmd2.TabIndex = 1
+        Me.cmd2.Text = "Settings"
+        Me.cmd2.UseVisualStyleBackColor = True
+        '
+        'cmd3
+        '
+        Me.cmd3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd3.Location = New System.Drawing.Point(20, 95)
+        Me.cmd3.Name = "cmd3"
+        Me.cmd3.Size = New System.Drawing.Size(200, 29)
+        Me.cmd3.TabIndex = 2
+        Me.cmd3.Text = "Alarms log"
+        Me.cmd3.UseVisualStyleBackColor = True
+        '
+        'cmd4
+        '
+        Me.cmd4.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmd4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd4.Location = New System.Drawing.Point(60, 145)
+        Me.cmd4.Name = "cmd4"
+        Me.cmd4.Size = New System.Drawing.Size(120, 29)
+        Me.cmd4.TabIndex = 3
+        Me.cmd4.Text = "Close"
+        Me.cmd4.UseVisualStyleBackColor = True
+        '
+        'frmDownload
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.CancelButton = Me.cmd4
+        Me.ClientSize = New System.Drawing.Size(240, 190)
+        Me.Controls.Add(Me.cmd4)
+        Me.Controls.Add(Me.cmd3)
+        Me.Controls.Add(Me.cmd2)
+        Me.Controls.Add(Me.cmd1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmDownload"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Download"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents cmd1 As System.Windows.Forms.Button
+    Friend WithEvents cmd2 As System.Windows.Forms.Button
+    Friend WithEvents cmd3 As System.Windows.Forms.Button
+    Friend WithEvents cmd4 As System.Windows.Forms.Button
+End Class
