@@ -2,35 +2,10 @@ Imports System.IO
 Imports PTerminal
 
 Public Class FilesTests
-    ''' <summary>
-    ''' Starts the program before any stand-in (it sets where they listen) and waits for the end of
-    ''' its Load, which runs after the window shows and resets intComPort.
-    ''' </summary>
-    Public Sub New()
-        WaitUntil(Function() UI(Function() Window.picGrafico3.Image IsNot Nothing))
-    End Sub
-
-    ''' <summary>Types a path into the program's open or save dialog and presses Open / Save.</summary>
-    Private Shared Sub Choose(ByVal file As String)
-        Dim d As Form = Nothing
-        WaitUntil(Function()
-                      d = UI(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible))
-                      Return d IsNot Nothing
-                  End Function)
-        UI(Sub()
-               d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-               CType(d.AcceptButton, Button).PerformClick()
-           End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' A stand-in on COM n, connected. The first poll of STAT_2 after start asks state 9 once, so
-    ''' this waits until that is over and FlagComm stays 3.
-    ''' </summary>
+    ''' <summary>A stand-in on COM n, connected.</summary>
     Private Shared Function Connected(ByVal n As Integer) As Regulator.Device
         Dim reg = Regulator(n)
-        Connect(n)
-        WaitUntil(Function() frmMain.STAT_2_Precedente = reg.Words(38) AndAlso frmMain.FlagComm = 3)
+        Connect(reg, n)
         Return reg
     End Function
 
@@ -46,7 +21,7 @@ Public Class FilesTests
         UIAsync(Sub() Window.Download.PerformClick())
         Dim d = Opened(Of frmDownload)()
         UIAsync(Sub() choice(d).PerformClick())
-        Choose(f)
+        ChooseFile(f)
         ' Closing the dialog before the file is written would cancel the save.
         WaitUntil(Function() File.Exists(f))
         UI(Sub() d.Close())
@@ -56,7 +31,7 @@ Public Class FilesTests
     ''' <summary>Menu Upload with the file, then frmUpload's Upload as EXPERT; returns the message.</summary>
     Private Shared Function Upload(ByVal f As String) As String
         UIAsync(Sub() Window.Upload.PerformClick())
-        Choose(f)
+        ChooseFile(f)
         Dim u = Opened(Of frmUpload)()
         frmMain.Utente = "EXPERT"
         UIAsync(Sub() u.cmd1.PerformClick())
@@ -80,7 +55,7 @@ Public Class FilesTests
         Dim reg = Connected(41)
         Dim f = Download(Function(d) d.cmd2, ".set")
         reg.Words(5) = 1111 : reg.Words(20) = 2222
-        Disconnect() : Connect(41)
+        Disconnect() : Connect(reg, 41)
         Upload(f)
         Assert.Equal({1111, 12000}, {reg.Words(5), reg.Words(20)})
         Disconnect() : reg.Stop()
@@ -100,7 +75,7 @@ Public Class FilesTests
     Public Sub EditDataBase_SaveWritesTheEdit()
         Dim f = TempFile(".csv", "a;b" & vbCrLf)
         UIAsync(Sub() Window.butEDIT.PerformClick())
-        Choose(f)
+        ChooseFile(f)
         Dim e = Opened(Of frmEditDataBase)()
         UI(Sub()
                e.TextBox1.Text &= "1;2"
@@ -113,7 +88,7 @@ Public Class FilesTests
     <Fact>
     Public Sub ComPort_ListsServedPortOnly_AndConnectUsesTheChoice()
         Dim other = Regulator(43), reg = Regulator(16)
-        Connect(43)
+        Connect(other, 43)
         ' A port among COM1-15 with nothing behind it (other tests use some of them).
         Dim free = Enumerable.Range(1, 15).First(Function(n)
                                                      Try

@@ -91,9 +91,8 @@ Module ProgramHost
     Public Function MessageShown() As String
         Dim box As Form = Shown("MessageBoxForm")
         Return UI(Function()
-                      Dim text = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
                       box.Close()
-                      Return text
+                      Return CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
                   End Function)
     End Function
 
@@ -106,12 +105,16 @@ Module ProgramHost
            End Sub)
     End Sub
 
+    Private ReadOnly Answered As New List(Of Form)
+
+    ''' <summary>The next form of that type shown, one not answered before (a closed one may linger).</summary>
     Private Function Shown(ByVal typeName As String) As Form
         Dim f As Form = Nothing
         WaitUntil(Function()
-                      f = UI(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = typeName AndAlso x.Visible))
+                      f = UI(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = typeName AndAlso x.Visible AndAlso Not Answered.Contains(x)))
                       Return f IsNot Nothing
                   End Function)
+        Answered.Add(f)
         Return f
     End Function
 End Module
