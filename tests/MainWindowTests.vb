@@ -99,7 +99,8 @@ Public Class MainWindowTests
         Dim radios = {w.optVolt0, w.optVolt1, w.optVolt2, w.optVolt3}
         Dim tops = {"600", "300", "350", "175"}
         For i = 0 To 3
-            UI(Sub() radios(i).Checked = True)
+            Dim radio = radios(i)
+            UI(Sub() radio.Checked = True)
             Assert.Equal(i, frmMain.intScalaVolt)
             Assert.Equal(tops(i), UI(Function() w.lblScala1G.Text))
         Next
