@@ -98,9 +98,8 @@ Public Class frmAPO
 
         intAddrConf = frmMain.udtEEPROM(10)
 
-        ' The division is floating point and is rounded into an Integer. It gives the delay only
-        ' while the low 12 bits stay under 2048, which holds when only bits 0 to 7 are set.
-        intDelay = intConf / 4096
+        ' The delay is the word's top four bits, so the integer division drops the low 12 bits.
+        intDelay = intConf \ 4096
 
         CheckBox1.Checked = False
         CheckBox2.Checked = False

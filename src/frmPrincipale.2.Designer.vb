@@ -2376,7 +2376,7 @@ Partial Class frmPrincipale
         '
         Me.optVolt2.AutoSize = True
         Me.optVolt2.BackColor = System.Drawing.Color.Transparent
-        Me.optVolt2.ForeColor = System.Drawing.Color.Transparent
+        Me.optVolt2.ForeColor = System.Drawing.Color.White
         Me.optVolt2.Location = New System.Drawing.Point(87, -1)
         Me.optVolt2.Name = "optVolt2"
         Me.optVolt2.Size = New System.Drawing.Size(39, 17)

@@ -34,6 +34,7 @@ Partial Friend Class frmPrincipale
                                 StatComm = 0
                             Else
                                 FlagComm = 2
+                                Exit For
                             End If
                         End If
                     Next

@@ -554,7 +554,10 @@ Partial Friend Class frmPrincipale
         grDraw.SmoothingMode = SmoothingMode.AntiAlias
 
         grDraw.DrawLine(Penna, Lancetta1_X1, Lancetta1_Y1, Lancetta1_X2, Lancetta1_Y2)
+        grDraw.Dispose()
+        Penna.Dispose()
 
+        If picGouge1.Image IsNot Nothing Then picGouge1.Image.Dispose()
         picGouge1.Image = bmpDraw
 
         picGouge1.Refresh()
@@ -617,7 +620,10 @@ Partial Friend Class frmPrincipale
         grDraw.SmoothingMode = SmoothingMode.AntiAlias
 
         grDraw.DrawLine(Penna, Lancetta2_X1, Lancetta2_Y1, Lancetta2_X2, Lancetta2_Y2)
+        grDraw.Dispose()
+        Penna.Dispose()
 
+        If picGouge2.Image IsNot Nothing Then picGouge2.Image.Dispose()
         picGouge2.Image = bmpDraw
 
         picGouge2.Refresh()

@@ -90,12 +90,12 @@ Partial Friend Class frmPrincipale
 
         ' GRIGLIA HORIZZONTALE \ VERTICALE
         For corrente = 0 To 150 Step 25
-            gr.DrawLine(pGray1, 0, corrente, picGrafico3.Width, corrente)
+            gr.DrawLine(pGray1, 0, corrente, picGrafico1.Width, corrente)
         Next corrente
 
         ' GRIGLIA VERTICALE 
         For corrente = 0 To 340 Step 20
-            gr.DrawLine(pGray1, corrente, 0, corrente, picGrafico3.Height)
+            gr.DrawLine(pGray1, corrente, 0, corrente, picGrafico1.Height)
         Next
 
         ' Shifts samples one slot toward the end, starting from the high end so each value is
@@ -262,6 +262,11 @@ Partial Friend Class frmPrincipale
         ' history scrolls left.
         bm.RotateFlip(RotateFlipType.RotateNoneFlipX)
 
+        gr.Dispose()
+        pGray1.Dispose()
+        BluPen.Dispose()
+        BluPen2.Dispose()
+        If picGrafico1.Image IsNot Nothing Then picGrafico1.Image.Dispose()
         picGrafico1.Image = bm
         picGrafico1.Refresh()
 
@@ -449,6 +454,11 @@ Partial Friend Class frmPrincipale
 
         bm.RotateFlip(RotateFlipType.RotateNoneFlipX)
 
+        gr.Dispose()
+        pGray2.Dispose()
+        BluPen.Dispose()
+        BluPen2.Dispose()
+        If picGrafico2.Image IsNot Nothing Then picGrafico2.Image.Dispose()
         picGrafico2.Image = bm
         picGrafico2.Refresh()
 
@@ -577,6 +587,11 @@ Partial Friend Class frmPrincipale
 
 
         ' FINE STAT CORRENTE
+        gr.Dispose()
+        pGray3.Dispose()
+        BluPen.Dispose()
+        BluPen2.Dispose()
+        If picGrafico3.Image IsNot Nothing Then picGrafico3.Image.Dispose()
         picGrafico3.Image = bm
         picGrafico3.Refresh()
 

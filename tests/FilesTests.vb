@@ -86,6 +86,16 @@ Public Class FilesTests
     End Sub
 
     <Fact>
+    Public Sub OpenFileForAdding_AppendsTheChosenFile()
+        For Each add In New Action(Of TextBox)() {AddressOf GestioneFile.FileManipulation.OpenFileForAdding, AddressOf GestioneFileDataBase.FileManipulation.OpenFileForAdding}
+            Dim t = UI(Function() New TextBox With {.Text = "a;"})
+            UIAsync(Sub() add(t))
+            ChooseFile(TempFile(".txt", "b"))
+            WaitUntil(Function() UI(Function() t.Text) = "a;b")
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ComPort_ListsServedPortOnly_AndConnectUsesTheChoice()
         Dim other = Regulator(43), reg = Regulator(16)
         Connect(other, 43)

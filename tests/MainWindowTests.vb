@@ -23,7 +23,8 @@ Public Class MainWindowTests
             WaitUntil(Function() UI(Function() w.lblTipo.Text) = "DER1")
             WaitUntil(Function() UI(Function() w.lblHours.Text) = "2:04.05")
             WaitUntil(Function() UI(Function() w.lblVOLT.Text) = "173.2")
-            Dim firstGraph = UI(Function() w.picGrafico1.Image)
+            Dim boxes = {w.picGouge1, w.picGouge2, w.picGrafico1, w.picGrafico2, w.picGrafico3}
+            Dim drawn = UI(Function() boxes.Select(Function(b) b.Image).ToArray())
             UI(Sub()
                    Assert.Equal("55.0", w.lblHertz.Text)
                    Assert.Equal("1111", w.lblPot1.Text)
@@ -35,7 +36,11 @@ Public Class MainWindowTests
                    Assert.Equal("Addr: 1", w.lblAddress.Text)
                    Assert.Equal("Disconnect", w.cmdComm.Text)
                End Sub)
-            WaitUntil(Function() UI(Function() w.picGrafico1.Image) IsNot firstGraph)
+            WaitUntil(Function() UI(Function() Enumerable.Range(0, 5).All(Function(i) boxes(i).Image IsNot drawn(i))))
+            ' Each drawing replaced is released (a disposed image has no size).
+            For Each old In drawn
+                Assert.Throws(Of ArgumentException)(Function() old.Width)
+            Next
             Disconnect()
             Assert.False(UI(Function() w.SerialComm.PortOpen))
             WaitUntil(Function() UI(Function() w.cmdComm.Text) = "Connect")

@@ -9,9 +9,10 @@ Public Class SettingsTests
     Implements IDisposable
     Private Dev As Regulator.Device
 
-    Private Function Open(Of T As Form)(ByVal com As Integer, ByVal entry As ToolStripItem) As T
+    Private Function Open(Of T As Form)(ByVal com As Integer, ByVal entry As ToolStripItem, Optional ByVal word17 As Integer = 12298) As T
         Dev = Regulator(com)
         Dev.Words(10) = &HA5A5
+        Dev.Words(17) = word17
         Connect(Dev, com)
         frmMain.Utente = "EXPERT"
         UIAsync(Sub() entry.PerformClick())
@@ -94,7 +95,9 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub Apo_ChangesWord17AndBit5()
-        Dim f = Open(Of frmAPO)(21, Window._MenuSettings_1)
+        ' Delay 3 with bit 11 set, which no box owns and which must not round the delay up.
+        Dim f = Open(Of frmAPO)(21, Window._MenuSettings_1, 12298 Or &H800)
+        Assert.Equal(3, UI(Function() f.TrackBar1.Value))
         UI(Sub() f.CheckBox1.Checked = True)
         UI(Sub() f.CheckBox9.Checked = True)
         Press(f.cmd1)

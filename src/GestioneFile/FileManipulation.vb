@@ -64,7 +64,7 @@ Namespace GestioneFile
         End Sub
 
         Public Shared Sub CheckCommandLine(ByVal txtDisplay As TextBox)
-            If Command() IsNot "" Then
+            If Command() <> "" Then
                 Dim cmdLine As String
 
                 ' Only the first argument is used, so a path containing spaces must be quoted to
@@ -107,7 +107,7 @@ Namespace GestioneFile
                     ' DocumentPath and DocumentName are not touched, so Save still targets the
                     ' current document.
                     myStream = New StreamReader(.FileName, True)
-                    txtDisplay.Text = myStream.ReadToEnd()
+                    txtDisplay.Text &= myStream.ReadToEnd()
                     myStream.Close()
                 End If
             End With

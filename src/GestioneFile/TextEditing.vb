@@ -17,7 +17,7 @@ Public Class TextEditing
         Dim DataPresa As String
 
         ' The date comes from the PC clock when the text is built, not from the regulator.
-        DataPresa = System.DateTime.Now.ToString("dd/MM/yyyy  hh:mm")
+        DataPresa = System.DateTime.Now.ToString("dd/MM/yyyy  HH:mm")
 
         ' This first line is assigned, not appended, so whatever was in the text box before is
         ' discarded.
@@ -91,7 +91,7 @@ Public Class TextEditing
     Public Shared Sub CreaSettingsData()
         Dim DataPresa As String
 
-        DataPresa = System.DateTime.Now.ToString("dd/MM/yyyy  hh:mm")
+        DataPresa = System.DateTime.Now.ToString("dd/MM/yyyy  HH:mm")
 
         frmPrincipale.txtData.Text = "% DALVERO S.p.A." & vbCrLf
 
@@ -150,7 +150,7 @@ Public Class TextEditing
         Dim DataPresa As String
 
         Dim dt As DateTime = DateTime.Now
-        DataPresa = dt.ToString("dd/MM/yyyy  hh:mm")
+        DataPresa = dt.ToString("dd/MM/yyyy  HH:mm")
 
         ' Unlike the two parameter files, the lines of this report have no "%" prefix.
         frmPrincipale.txtData.Text = "DALVERO S.p.A." & vbCrLf

@@ -98,7 +98,7 @@ Public Class FileManipulation
             .Multiselect = False
             If .ShowDialog = DialogResult.OK Then
                 Dim xStream As New StreamReader(.FileName, True)
-                txtDisplay.Text = xStream.ReadToEnd()
+                txtDisplay.Text &= xStream.ReadToEnd()
                 xStream.Close()
             End If
         End With
