@@ -69,11 +69,11 @@ Public Class frmAPO
                     intConf = intConf + intDelay
 
                     'Bit 5 Address Configuration
-                    BitClear(intAddrConf, 5)
+                    BitClear(intAddrConf, _CNFG_W_FREE_1)
                     ' Bit 5 is cleared first so that Norm.Open writes 0. All other bits keep the
                     ' value read at load.
                     If CheckBox10.Checked = True Then
-                        BitSet(intAddrConf, 5)
+                        BitSet(intAddrConf, _CNFG_W_FREE_1)
                     End If
 
                     frmMain.intDELAY_SELECT_APO = intConf
@@ -94,9 +94,9 @@ Public Class frmAPO
 
         Dim result As Boolean
 
-        intConf = frmMain.udtEEPROM(17)
+        intConf = frmMain.udtEEPROM(DELAY_SELECT_APO)
 
-        intAddrConf = frmMain.udtEEPROM(10)
+        intAddrConf = frmMain.udtEEPROM(ADDR_CONF)
 
         ' The delay is the word's top four bits, so the integer division drops the low 12 bits.
         intDelay = intConf \ 4096
@@ -154,7 +154,7 @@ Public Class frmAPO
         End If
 
         ' Exactly one contact option ends up checked, whatever the stored bit is.
-        result = BitGet(intAddrConf, 5)
+        result = BitGet(intAddrConf, _CNFG_W_FREE_1)
         If result = True Then
             CheckBox10.Checked = True
         Else
@@ -187,7 +187,7 @@ Public Class frmAPO
 
         ' The "(Default)" mark goes under Norm.Open when udtEEPROM(0) is below 18, otherwise under
         ' Norm.Closed.
-        If frmMain.udtEEPROM(0) < 18 Then
+        If frmMain.udtEEPROM(VER_FIRM) < 18 Then
 
             lblDef17.Text = "(Default)"
             lblDef18.Text = ""

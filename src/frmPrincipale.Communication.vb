@@ -24,7 +24,7 @@ Partial Friend Class frmPrincipale
                         intComPort = Val(Mid(myPort, 4))
                         If PORT_Open() = True Then
                             StatComm = 0
-                            strRispostaFind = CMD_RXNWords(0, 1)
+                            strRispostaFind = CMD_RXNWords(VER_FIRM, 1)
                             ' A port that does not answer a one-word read of address 0 is closed,
                             ' and FlagComm goes back to 0.
                             If strRispostaFind = "" Then
@@ -41,7 +41,7 @@ Partial Friend Class frmPrincipale
                 Else
                     If PORT_Open() = True Then
                         StatComm = 0
-                        strRispostaFind = CMD_RXNWords(0, 1)
+                        strRispostaFind = CMD_RXNWords(VER_FIRM, 1)
                         ' With a fixed port, no reply leaves FlagComm at 1, so the probe runs
                         ' again on the next call.
                         If strRispostaFind = "" Then
@@ -200,40 +200,40 @@ Partial Friend Class frmPrincipale
                 Dim strRisposta As String
                 StatComm = 0
 
-                strRisposta = CMD_TXWord(19, intP_VOLT)
+                strRisposta = CMD_TXWord(P_VOLT, intP_VOLT)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(20, intP_STAB)
+                strRisposta = CMD_TXWord(P_STAB, intP_STAB)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(21, intP_HZ)
+                strRisposta = CMD_TXWord(P_HZ, intP_HZ)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(22, intP_AMP)
+                strRisposta = CMD_TXWord(P_AMP, intP_AMP)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                strRisposta = CMD_TXWord(10, intADDR_CONF)
+                strRisposta = CMD_TXWord(ADDR_CONF, intADDR_CONF)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
                 ' The mirror is updated even when a write above failed. After a failure it can
                 ' differ from the device until state 2 reloads it.
-                udtEEPROM(19) = intP_VOLT
-                udtEEPROM(20) = intP_STAB
-                udtEEPROM(21) = intP_HZ
-                udtEEPROM(22) = intP_AMP
-                udtEEPROM(10) = intADDR_CONF
+                udtEEPROM(P_VOLT) = intP_VOLT
+                udtEEPROM(P_STAB) = intP_STAB
+                udtEEPROM(P_HZ) = intP_HZ
+                udtEEPROM(P_AMP) = intP_AMP
+                udtEEPROM(ADDR_CONF) = intADDR_CONF
 
                 ' Word 31 is written last, after the changed words and after the udtEEPROM
                 ' updates, so CalChecksumEEprom is called with the mirror already holding the new
                 ' values. Keep this order.
-                strRisposta = CMD_TXWord(31, CalChecksumEEprom)
+                strRisposta = CMD_TXWord(ADD_CSUM, CalChecksumEEprom)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
@@ -256,20 +256,20 @@ Partial Friend Class frmPrincipale
                 Dim strRisposta As String
                 StatComm = 0
 
-                strRisposta = CMD_TXWord(17, intDELAY_SELECT_APO)
+                strRisposta = CMD_TXWord(DELAY_SELECT_APO, intDELAY_SELECT_APO)
 
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(10, intADDR_CONF)
+                strRisposta = CMD_TXWord(ADDR_CONF, intADDR_CONF)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                udtEEPROM(17) = intDELAY_SELECT_APO
-                udtEEPROM(10) = intADDR_CONF
+                udtEEPROM(DELAY_SELECT_APO) = intDELAY_SELECT_APO
+                udtEEPROM(ADDR_CONF) = intADDR_CONF
 
-                strRisposta = CMD_TXWord(31, CalChecksumEEprom)
+                strRisposta = CMD_TXWord(ADD_CSUM, CalChecksumEEprom)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
@@ -296,38 +296,38 @@ Partial Friend Class frmPrincipale
                 Dim strRisposta As String
                 StatComm = 0
 
-                strRisposta = CMD_TXWord(10, intADDR_CONF)
+                strRisposta = CMD_TXWord(ADDR_CONF, intADDR_CONF)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                strRisposta = CMD_TXWord(16, intVARIAZ_MAX_VEXT)
+                strRisposta = CMD_TXWord(VARIAZ_MAX_VEXT, intVARIAZ_MAX_VEXT)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                strRisposta = CMD_TXWord(25, intTEMPO_IN_CORTO)
+                strRisposta = CMD_TXWord(TEMPO_IN_CORTO, intTEMPO_IN_CORTO)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                strRisposta = CMD_TXWord(8, intMULTIF1_)
+                strRisposta = CMD_TXWord(MULTIF1, intMULTIF1_)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                strRisposta = CMD_TXWord(9, intMULTIF2_)
+                strRisposta = CMD_TXWord(MULTIF2, intMULTIF2_)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                udtEEPROM(10) = intADDR_CONF
-                udtEEPROM(16) = intVARIAZ_MAX_VEXT
-                udtEEPROM(25) = intTEMPO_IN_CORTO
-                udtEEPROM(8) = intMULTIF1_
-                udtEEPROM(9) = intMULTIF2_
+                udtEEPROM(ADDR_CONF) = intADDR_CONF
+                udtEEPROM(VARIAZ_MAX_VEXT) = intVARIAZ_MAX_VEXT
+                udtEEPROM(TEMPO_IN_CORTO) = intTEMPO_IN_CORTO
+                udtEEPROM(MULTIF1) = intMULTIF1_
+                udtEEPROM(MULTIF2) = intMULTIF2_
 
-                strRisposta = CMD_TXWord(31, CalChecksumEEprom)
+                strRisposta = CMD_TXWord(ADD_CSUM, CalChecksumEEprom)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
@@ -365,11 +365,11 @@ Partial Friend Class frmPrincipale
                 End If
                 ' Only words 1 to 30 are stored in the mirror. Word 31 is the checksum written
                 ' just below.
-                If intWordAddress > 0 And intWordAddress < 31 Then
+                If intWordAddress > 0 And intWordAddress < ADD_CSUM Then
                     udtEEPROM(intWordAddress) = intWordData
                 End If
 
-                strRisposta = CMD_TXWord(31, CalChecksumEEprom)
+                strRisposta = CMD_TXWord(ADD_CSUM, CalChecksumEEprom)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
@@ -377,15 +377,15 @@ Partial Friend Class frmPrincipale
                 If StatComm = 0 Then
                     ' These addresses are the words state 6 writes from frmAdvanced. Its fields
                     ' are reloaded only after one of them changes.
-                    If intWordAddress = 10 Then
+                    If intWordAddress = ADDR_CONF Then
                         frmAdvanced.InitForm()
-                    ElseIf intWordAddress = 16 Then
+                    ElseIf intWordAddress = VARIAZ_MAX_VEXT Then
                         frmAdvanced.InitForm()
-                    ElseIf intWordAddress = 25 Then
+                    ElseIf intWordAddress = TEMPO_IN_CORTO Then
                         frmAdvanced.InitForm()
-                    ElseIf intWordAddress = 8 Then
+                    ElseIf intWordAddress = MULTIF1 Then
                         frmAdvanced.InitForm()
-                    ElseIf intWordAddress = 9 Then
+                    ElseIf intWordAddress = MULTIF2 Then
                         frmAdvanced.InitForm()
                     End If
 
@@ -404,7 +404,7 @@ Partial Friend Class frmPrincipale
                 Else
                     ' Word 26 is read signed through Val, as in state 3. In that case intWordData
                     ' is not updated.
-                    If intWordAddress = 26 Then
+                    If intWordAddress = PAR_SOVRAVELOCITA Then
                         frmAdvanced.TextBox6.Text = CStr(CInt(Val("&H" & Mid(strRisposta, 1, 4))))
                     Else
                         intWordData = CInt("&H" & Mid(strRisposta, 1, 4))
@@ -425,32 +425,32 @@ Partial Friend Class frmPrincipale
                 ' Each pair of words forms one 32-bit counter, with the first word as the high
                 ' half. Eight pairs are spaced six words apart, and 144-145 is a ninth. All nine
                 ' are summed as seconds.
-                strRisposta = CMD_RXNWords(78, 1)
-                strRisposta = strRisposta & CMD_RXNWords(79, 1)
+                strRisposta = CMD_RXNWords(TTH_A01, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A01, 1)
 
-                strRisposta = strRisposta & CMD_RXNWords(84, 1)
-                strRisposta = strRisposta & CMD_RXNWords(85, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTH_A02, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A02, 1)
 
-                strRisposta = strRisposta & CMD_RXNWords(90, 1)
-                strRisposta = strRisposta & CMD_RXNWords(91, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTH_A03, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A03, 1)
 
-                strRisposta = strRisposta & CMD_RXNWords(96, 1)
-                strRisposta = strRisposta & CMD_RXNWords(97, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTH_A04, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A04, 1)
 
-                strRisposta = strRisposta & CMD_RXNWords(102, 1)
-                strRisposta = strRisposta & CMD_RXNWords(103, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTH_A05, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A05, 1)
 
-                strRisposta = strRisposta & CMD_RXNWords(108, 1)
-                strRisposta = strRisposta & CMD_RXNWords(109, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTH_A06, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A06, 1)
 
-                strRisposta = strRisposta & CMD_RXNWords(114, 1)
-                strRisposta = strRisposta & CMD_RXNWords(115, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTH_A07, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A07, 1)
 
-                strRisposta = strRisposta & CMD_RXNWords(120, 1)
-                strRisposta = strRisposta & CMD_RXNWords(121, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTH_A08, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A08, 1)
 
-                strRisposta = strRisposta & CMD_RXNWords(144, 1)
-                strRisposta = strRisposta & CMD_RXNWords(145, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTH_A12, 1)
+                strRisposta = strRisposta & CMD_RXNWords(TTL_A12, 1)
 
                 If strRisposta = "" Then
                     StatComm = 1
@@ -524,7 +524,7 @@ Partial Friend Class frmPrincipale
                     udtEEPROM(intVar) = udtEEPROMCopia(intVar)
                 Next
 
-                strRisposta = CMD_TXWord(31, CalChecksumEEprom)
+                strRisposta = CMD_TXWord(ADD_CSUM, CalChecksumEEprom)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
@@ -541,43 +541,43 @@ Partial Friend Class frmPrincipale
                 Dim strRisposta As String
                 StatComm = 0
 
-                strRisposta = CMD_TXWord(14, intLIMITE_VOUT)
+                strRisposta = CMD_TXWord(LIMITE_VOUT, intLIMITE_VOUT)
 
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
                 ' Word 21 is also written, from intP_HZ, in states 4 and 13. Here it takes intPHZ.
-                strRisposta = CMD_TXWord(21, intPHZ)
+                strRisposta = CMD_TXWord(P_HZ, intPHZ)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(23, intPENDENZA_VF)
+                strRisposta = CMD_TXWord(PENDENZA_VF, intPENDENZA_VF)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(24, intRAMP_START)
+                strRisposta = CMD_TXWord(RAMP_START, intRAMP_START)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(18, intSTEP_SP_VAR)
-                If strRisposta = "" Then
-                    StatComm = 1
-                End If
-
-                strRisposta = CMD_TXWord(10, intADDR_CONF)
+                strRisposta = CMD_TXWord(STEP_SP_VAR, intSTEP_SP_VAR)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                udtEEPROM(14) = intLIMITE_VOUT
-                udtEEPROM(21) = intPHZ
-                udtEEPROM(23) = intPENDENZA_VF
-                udtEEPROM(24) = intRAMP_START
-                udtEEPROM(18) = intSTEP_SP_VAR
-                udtEEPROM(10) = intADDR_CONF
+                strRisposta = CMD_TXWord(ADDR_CONF, intADDR_CONF)
+                If strRisposta = "" Then
+                    StatComm = 1
+                End If
+
+                udtEEPROM(LIMITE_VOUT) = intLIMITE_VOUT
+                udtEEPROM(P_HZ) = intPHZ
+                udtEEPROM(PENDENZA_VF) = intPENDENZA_VF
+                udtEEPROM(RAMP_START) = intRAMP_START
+                udtEEPROM(STEP_SP_VAR) = intSTEP_SP_VAR
+                udtEEPROM(ADDR_CONF) = intADDR_CONF
 
 
-                strRisposta = CMD_TXWord(31, CalChecksumEEprom)
+                strRisposta = CMD_TXWord(ADD_CSUM, CalChecksumEEprom)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
@@ -608,24 +608,24 @@ Partial Friend Class frmPrincipale
                 Dim strRisposta As String
                 StatComm = 0
 
-                strRisposta = CMD_TXWord(19, intP_VOLT)
+                strRisposta = CMD_TXWord(P_VOLT, intP_VOLT)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(20, intP_STAB)
+                strRisposta = CMD_TXWord(P_STAB, intP_STAB)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(21, intP_HZ)
+                strRisposta = CMD_TXWord(P_HZ, intP_HZ)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
-                strRisposta = CMD_TXWord(22, intP_AMP)
+                strRisposta = CMD_TXWord(P_AMP, intP_AMP)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
 
-                strRisposta = CMD_TXWord(10, intADDR_CONF)
+                strRisposta = CMD_TXWord(ADDR_CONF, intADDR_CONF)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If
@@ -637,14 +637,14 @@ Partial Friend Class frmPrincipale
                     StatComm = 1
                 End If
 
-                udtEEPROM(19) = intP_VOLT
-                udtEEPROM(20) = intP_STAB
-                udtEEPROM(21) = intP_HZ
-                udtEEPROM(22) = intP_AMP
-                udtEEPROM(10) = intADDR_CONF
+                udtEEPROM(P_VOLT) = intP_VOLT
+                udtEEPROM(P_STAB) = intP_STAB
+                udtEEPROM(P_HZ) = intP_HZ
+                udtEEPROM(P_AMP) = intP_AMP
+                udtEEPROM(ADDR_CONF) = intADDR_CONF
                 udtEEPROM(intWordAddress) = intWordData
 
-                strRisposta = CMD_TXWord(31, CalChecksumEEprom)
+                strRisposta = CMD_TXWord(ADD_CSUM, CalChecksumEEprom)
                 If strRisposta = "" Then
                     StatComm = 1
                 End If

@@ -67,7 +67,7 @@ Partial Friend Class frmPrincipale
         End If
 
         ' Calcolo dei Hertz da visualizzare sul quadrante                        
-        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 4)
+        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_JUMP_5060)
 
         ' Bit 4 of word 10 decides whether the 50/60 Hz choice comes from live STAT_2 bit 15 or
         ' from stored bit 14 of word 10.
@@ -80,7 +80,7 @@ Partial Friend Class frmPrincipale
                 int5060HZ = 50
             End If
         Else
-            bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 14)
+            bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_VAL_J5060)
             If bWertVar = True Then
                 int5060HZ = 60
             Else
@@ -102,19 +102,19 @@ Partial Friend Class frmPrincipale
                 ' Bit 10 of word 10 is also the potentiometer 3 presence bit. When it is set, the
                 ' reference follows the live intL34 instead of stored word 21. The result runs
                 ' from 40 to 50 Hz in 50 Hz mode and from 48 to 60 Hz in 60 Hz mode.
-                bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 10) 'controlla crossarea 50-60
+                bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_TRIM2) 'controlla crossarea 50-60
                 If bWertVar = True Then
                     RifHertz = 40 + (intL34 * 10 / 32767)
                 Else
-                    RifHertz = 40 + (udtEEPROM(21) * 10 / 32767)
+                    RifHertz = 40 + (udtEEPROM(P_HZ) * 10 / 32767)
                 End If
 
             Else
-                bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 10) 'controlla crossarea50 60
+                bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_TRIM2) 'controlla crossarea50 60
                 If bWertVar = True Then
                     RifHertz = 48 + (intL34 * 12) / 32767
                 Else
-                    RifHertz = 48 + (udtEEPROM(21) * 12 / 32767)
+                    RifHertz = 48 + (udtEEPROM(P_HZ) * 12 / 32767)
                 End If
 
             End If
@@ -133,15 +133,15 @@ Partial Friend Class frmPrincipale
 
         ' Below 15 in entry 0, the threshold comes from intL35 or from stored word 22, chosen by
         ' bit 11 (the potentiometer 4 presence bit). Otherwise intL55 is used.
-        If udtEEPROM(0) < 15 Then
-            bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 11)
+        If udtEEPROM(VER_FIRM) < 15 Then
+            bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_TRIM3)
             If bWertVar = True Then
                 AmpThreshold = intL35 * 100 / 32767           ' Sogliazzo corretto 5a 16 bit
                 AmpThresholdInt = intL35
 
             Else
-                AmpThreshold = udtEEPROM(22) * 100 / 32767
-                AmpThresholdInt = udtEEPROM(22)
+                AmpThreshold = udtEEPROM(P_AMP) * 100 / 32767
+                AmpThresholdInt = udtEEPROM(P_AMP)
 
             End If
         Else
@@ -294,28 +294,28 @@ Partial Friend Class frmPrincipale
         ' 11    PO4
 
         '********************************potenziometriiiiiiiii
-        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 8)
+        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_TRIM0)
         If bWertVar = True Then
             _picPot_0.BackgroundImage = picPotON.BackgroundImage
         Else
             _picPot_0.BackgroundImage = picPotOFF.BackgroundImage
         End If
 
-        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 9)
+        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_TRIM1)
         If bWertVar = True Then
             _picPot_1.BackgroundImage = picPotON.BackgroundImage
         Else
             _picPot_1.BackgroundImage = picPotOFF.BackgroundImage
         End If
 
-        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 10)
+        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_TRIM2)
         If bWertVar = True Then
             _picPot_2.BackgroundImage = picPotON.BackgroundImage
         Else
             _picPot_2.BackgroundImage = picPotOFF.BackgroundImage
         End If
 
-        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(10), 11)
+        bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(ADDR_CONF), _CNFG_W_TRIM3)
         If bWertVar = True Then
             _picPot_3.BackgroundImage = picPotON.BackgroundImage
         Else
@@ -443,12 +443,12 @@ Partial Friend Class frmPrincipale
         ' before it. The text reads "Disconnect" whenever FlagComm is above 1.
         If cmdComm.Text = "Disconnect" Then
             ' verifica se Display LCD
-            If udtEEPROM(0) > 20 Then
-                If udtEEPROM(2) = &H4412 Or udtEEPROM(2) = &H4B12 Then
+            If udtEEPROM(VER_FIRM) > 20 Then
+                If udtEEPROM(CONFIG_SW1) = &H4412 Or udtEEPROM(CONFIG_SW1) = &H4B12 Then
                     strTipoStrumento = "DER2"
                     lblTipo.Text = strTipoStrumento
                 Else
-                    bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(2), 14)        ' Strumento Det. Rel3
+                    bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(CONFIG_SW1), DER1)        ' Strumento Det. Rel3
                     If bWertVar = True Then
                         strTipoStrumento = "DER1"
                         lblTipo.Text = strTipoStrumento
@@ -459,7 +459,7 @@ Partial Friend Class frmPrincipale
 
                 End If
             Else
-                bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(2), 14)        ' Strumento Det. Rel3
+                bWertVar = PTerminal.SerialComm.BitGet(udtEEPROM(CONFIG_SW1), DER1)        ' Strumento Det. Rel3
                 If bWertVar = True Then
                     strTipoStrumento = "DER1"
                     lblTipo.Text = strTipoStrumento
@@ -476,7 +476,7 @@ Partial Friend Class frmPrincipale
         End If
 
         ' The address is shown even while disconnected.
-        lblAddress.Text = "Addr: " & udtEEPROM(1)
+        lblAddress.Text = "Addr: " & udtEEPROM(ADDR_SLAVE)
 
     End Sub
 
