@@ -90,7 +90,7 @@ Public Class frmAPO
 
     End Sub
 
-    Private Sub frmPot_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAPO_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim result As Boolean
 
@@ -161,7 +161,7 @@ Public Class frmAPO
             CheckBox9.Checked = True
         End If
 
-        ' A stored word near 65535 rounds to 16, and TrackBar.Value throws outside 0 to 15.
+        ' TrackBar.Value throws outside 0 to 15.
         If intDelay > TrackBar1.Maximum Then intDelay = TrackBar1.Maximum
 
         TrackBar1.Value = intDelay
