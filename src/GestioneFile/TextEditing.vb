@@ -64,7 +64,7 @@ Public Class TextEditing
         ' The value at index 0 is labelled as the firmware revision. Below 18, index 27 is
         ' labelled as the shutdown threshold; from 18 up it is labelled as the under excitation
         ' threshold. Only the label changes, and the value printed is the same either way.
-        If frmMain.udtEEPROM(0) < 18 Then
+        If frmMain.udtEEPROM(VER_FIRM) < 18 Then
             frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "27 " & Format(frmMain.udtEEPROM(27), "00000") & " 	Shutdown threshold" & vbCrLf
         Else
             frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "27 " & Format(frmMain.udtEEPROM(27), "00000") & " 	Under excitation threshold" & vbCrLf
@@ -72,7 +72,7 @@ Public Class TextEditing
         frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "28 " & Format(frmMain.udtEEPROM(28), "00000") & " 	Ki Over-excitation regulator" & vbCrLf
         ' The same revision test picks the label for index 29. Keep this boundary the same as the
         ' one above and the one in CreaSettingsData.
-        If frmMain.udtEEPROM(0) < 18 Then
+        If frmMain.udtEEPROM(VER_FIRM) < 18 Then
             frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "29 " & Format(frmMain.udtEEPROM(29), "00000") & " 	Kp Over-excitation regulator" & vbCrLf
         Else
             frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "29 " & Format(frmMain.udtEEPROM(29), "00000") & " 	AMP/F Slope" & vbCrLf
@@ -125,13 +125,13 @@ Public Class TextEditing
         frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "26 " & Format(frmMain.udtEEPROM(26), "00000") & " 	Overspeed threshold" & vbCrLf
         ' Index 0 is not printed in this file, but it still selects the labels below. udtEEPROM(0)
         ' must therefore hold the revision before this routine runs.
-        If frmMain.udtEEPROM(0) < 18 Then
+        If frmMain.udtEEPROM(VER_FIRM) < 18 Then
             frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "27 " & Format(frmMain.udtEEPROM(27), "00000") & " 	Shutdown threshold" & vbCrLf
         Else
             frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "27 " & Format(frmMain.udtEEPROM(27), "00000") & " 	Under excitation threshold" & vbCrLf
         End If
         frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "28 " & Format(frmMain.udtEEPROM(28), "00000") & " 	Ki Over-excitation regulator" & vbCrLf
-        If frmMain.udtEEPROM(0) < 18 Then
+        If frmMain.udtEEPROM(VER_FIRM) < 18 Then
             frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "29 " & Format(frmMain.udtEEPROM(29), "00000") & " 	Kp Over-excitation regulator" & vbCrLf
         Else
             frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "29 " & Format(frmMain.udtEEPROM(29), "00000") & " 	AMP/F Slope" & vbCrLf
@@ -159,7 +159,7 @@ Public Class TextEditing
         frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & " " & vbCrLf
         ' The serial number is the high part and the low part, each padded to five digits and
         ' joined together. For example, 12 and 345 give "0001200345".
-        frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "AVR:       " & Format(frmMain.udtEEPROM(3), "00000") & Format(frmMain.udtEEPROM(4), "00000") & vbCrLf
+        frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "AVR:       " & Format(frmMain.udtEEPROM(N_SERIE_WH), "00000") & Format(frmMain.udtEEPROM(N_SERIE_WL), "00000") & vbCrLf
         frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "Date:      " & DataPresa & vbCrLf
         frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & "Note:      " & vbCrLf
         frmPrincipale.txtData.Text = frmPrincipale.txtData.Text & " " & vbCrLf
