@@ -14,10 +14,10 @@ Public Class FileManipulation
 
     Public Shared Sub Open(ByVal txtDisplay As TextBox)
         'Create a New instance of the OpenFileDialog Class
-        Dim w As New OpenFileDialog
+        Dim opnDlg As New OpenFileDialog
 
         'Give the dialog a Title, and a file filter
-        With w
+        With opnDlg
             .DefaultExt = "csv"
             .Title = "Open"
             .Filter = "Data Files (*.csv)|*.csv|All Files (*.*)|*.*"
@@ -35,11 +35,11 @@ Public Class FileManipulation
                 frmPrincipale.DocumentName = f.Name
 
                 'Create a New instance of the StreamReader
-                Dim sw As New StreamReader(frmPrincipale.DocumentPath, True)
+                Dim myStream As New StreamReader(frmPrincipale.DocumentPath, True)
                 'Read all the file
-                txtDisplay.Text = sw.ReadToEnd()
+                txtDisplay.Text = myStream.ReadToEnd()
 
-                sw.Close()
+                myStream.Close()
 
                 Application.DoEvents()
 
@@ -50,21 +50,21 @@ Public Class FileManipulation
     End Sub
 
     Public Shared Sub Save(ByVal txtDisplay As TextBox)
-        Dim X As New StreamWriter(frmPrincipale.DocumentPath)
-        X.Write(txtDisplay.Text)
-        X.Close()
+        Dim myStream As New StreamWriter(frmPrincipale.DocumentPath)
+        myStream.Write(txtDisplay.Text)
+        myStream.Close()
     End Sub
 
     Public Shared Sub SaveAs(ByVal txtDisplay As TextBox, ByVal strTipo As String)
-        Dim y As New SaveFileDialog, FInfo As FileInfo, YStream As StreamWriter
-        With y
+        Dim savDlg As New SaveFileDialog, FInfo As FileInfo, myStream As StreamWriter
+        With savDlg
             .Filter = "Data Files (*." & strTipo & ") |*." & strTipo & "| All Files (*.*)|*.*"
             .Title = "Save As"
             If .ShowDialog = DialogResult.OK Then
                 frmPrincipale.DocumentPath = .FileName
-                YStream = New StreamWriter(frmPrincipale.DocumentPath)
-                YStream.Write(txtDisplay.Text)
-                YStream.Close()
+                myStream = New StreamWriter(frmPrincipale.DocumentPath)
+                myStream.Write(txtDisplay.Text)
+                myStream.Close()
                 FInfo = New FileInfo(frmPrincipale.DocumentPath)
                 frmPrincipale.DocumentName = FInfo.Name
             End If
@@ -83,23 +83,23 @@ Public Class FileManipulation
             Dim f As New FileInfo(Path)
             frmPrincipale.DocumentName = f.Name
             frmPrincipale.DocumentPath = f.FullName
-            Dim xStream As New StreamReader(Path, True)
-            txtDisplay.Text = xStream.ReadToEnd
-            xStream.Close()
+            Dim myStream As New StreamReader(Path, True)
+            txtDisplay.Text = myStream.ReadToEnd
+            myStream.Close()
         End If
     End Sub
 
     Public Shared Sub OpenFileForAdding(ByVal txtDisplay As TextBox)
-        Dim x As New OpenFileDialog
-        With x
+        Dim opnDlg As New OpenFileDialog
+        With opnDlg
             .DefaultExt = "txt"
             .Title = "Open"
             .Filter = "Text Files (*.txt)|*.txt|All Files (*.*)|*.*"
             .Multiselect = False
             If .ShowDialog = DialogResult.OK Then
-                Dim xStream As New StreamReader(.FileName, True)
-                txtDisplay.Text &= xStream.ReadToEnd()
-                xStream.Close()
+                Dim myStream As New StreamReader(.FileName, True)
+                txtDisplay.Text &= myStream.ReadToEnd()
+                myStream.Close()
             End If
         End With
     End Sub
@@ -155,10 +155,10 @@ Public Class FileManipulation
             'Create a file stream To read the encrypted file back.
             Dim fsread As New FileStream(sInputFilename, FileMode.Open, FileAccess.Read)
             'Create a DES decryptor from the DES instance.
-            Dim desdencrypt As ICryptoTransform = DES.CreateDecryptor()
+            Dim desdecrypt As ICryptoTransform = DES.CreateDecryptor()
             'Create crypto stream set To read And Do a 
             'DES decryption transform on incoming bytes.
-            Dim cryptostreamDecr As New CryptoStream(fsread, desdencrypt, CryptoStreamMode.Read)
+            Dim cryptostreamDecr As New CryptoStream(fsread, desdecrypt, CryptoStreamMode.Read)
             'Write the decrypted contents to the output file.
             Dim fsDecrypted As New StreamWriter(sOutputFilename)
             fsDecrypted.Write(New StreamReader(cryptostreamDecr).ReadToEnd)
@@ -177,8 +177,8 @@ Public Class FileManipulation
             DES.Key = ASCIIEncoding.ASCII.GetBytes(sKey)
             DES.IV = ASCIIEncoding.ASCII.GetBytes(sKey)
             Dim fsread As New FileStream(My.Application.Info.DirectoryPath & "/" & sInputFilename, FileMode.Open, FileAccess.Read)
-            Dim desdencrypt As ICryptoTransform = DES.CreateDecryptor()
-            Dim cryptostreamDecr As New CryptoStream(fsread, desdencrypt, CryptoStreamMode.Read)
+            Dim desdecrypt As ICryptoTransform = DES.CreateDecryptor()
+            Dim cryptostreamDecr As New CryptoStream(fsread, desdecrypt, CryptoStreamMode.Read)
             Dim reader As New StreamReader(cryptostreamDecr)
             DecryptString = reader.ReadToEnd()
             fsread.Close()
