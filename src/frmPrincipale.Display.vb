@@ -498,7 +498,7 @@ Partial Friend Class frmPrincipale
         Dim centroY1 As Short
 
         Dim ScalaMax As Short
-        Dim TemporaneoX As Short
+        Dim Lunghezza As Short
 
         Dim Penna As Pen
         Dim Angolo As Single
@@ -528,7 +528,7 @@ Partial Friend Class frmPrincipale
             ScalaMax = 500
         End If
 
-        TemporaneoX = 55
+        Lunghezza = 55
 
 
         ' Position 0 gives -0.8π (-144°) and position ScalaMax gives +0.2π (+36°), a 180° sweep.
@@ -542,14 +542,14 @@ Partial Friend Class frmPrincipale
         ' For angles between -π and π this equals centroY1 + 55·sin(angle). Screen y grows
         ' downward, so negative angles put the tip above the pivot.
         If Angolo < PI And Angolo >= 0 Then
-            Lancetta1_Y2 = centroY1 + Math.Abs(TemporaneoX * Math.Sin(CDbl(Angolo)))
+            Lancetta1_Y2 = centroY1 + Math.Abs(Lunghezza * Math.Sin(Angolo))
         Else
-            Lancetta1_Y2 = centroY1 - Math.Abs(TemporaneoX * Math.Sin(CDbl(Angolo)))
+            Lancetta1_Y2 = centroY1 - Math.Abs(Lunghezza * Math.Sin(Angolo))
         End If
 
 
         ' Assigning to a Short rounds the pixel coordinate.
-        Lancetta1_X2 = centroX1 + TemporaneoX * Math.Cos(CDbl(Angolo))
+        Lancetta1_X2 = centroX1 + Lunghezza * Math.Cos(Angolo)
 
         grDraw.SmoothingMode = SmoothingMode.AntiAlias
 
@@ -580,7 +580,7 @@ Partial Friend Class frmPrincipale
         Dim centroY2 As Short
 
         Dim ScalaMax As Short
-        Dim TemporaneoX As Short
+        Dim Lunghezza As Short
 
         Dim Penna As Pen
         Dim Angolo As Single
@@ -598,7 +598,7 @@ Partial Friend Class frmPrincipale
 
         ScalaMax = 125
 
-        TemporaneoX = 55
+        Lunghezza = 55
 
 
         ' With ScalaMax 125, 50 Hz gives -0.4π, which puts the tip near (81, 20).
@@ -609,13 +609,13 @@ Partial Friend Class frmPrincipale
         Lancetta2_Y1 = centroY2
 
         If Angolo < PI And Angolo >= 0 Then
-            Lancetta2_Y2 = centroY2 + Math.Abs(TemporaneoX * Math.Sin(CDbl(Angolo)))
+            Lancetta2_Y2 = centroY2 + Math.Abs(Lunghezza * Math.Sin(Angolo))
         Else
-            Lancetta2_Y2 = centroY2 - Math.Abs(TemporaneoX * Math.Sin(CDbl(Angolo)))
+            Lancetta2_Y2 = centroY2 - Math.Abs(Lunghezza * Math.Sin(Angolo))
         End If
 
 
-        Lancetta2_X2 = centroX2 + TemporaneoX * Math.Cos(CDbl(Angolo))
+        Lancetta2_X2 = centroX2 + Lunghezza * Math.Cos(Angolo)
 
         grDraw.SmoothingMode = SmoothingMode.AntiAlias
 

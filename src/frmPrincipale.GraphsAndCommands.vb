@@ -20,8 +20,8 @@ Partial Friend Class frmPrincipale
         Dim inizioy As Integer
         Dim fineY As Integer
         Dim pGray1 As Pen
+        Dim NeroPen As Pen
         Dim BluPen As Pen
-        Dim BluPen2 As Pen
 
 
         PicWidth = picGrafico1.Width
@@ -33,8 +33,8 @@ Partial Friend Class frmPrincipale
 
         pGray1 = New Pen(System.Drawing.Color.Gray, 1)
 
-        BluPen = New Pen(System.Drawing.Color.Black, 3)
-        BluPen2 = New Pen(System.Drawing.Color.RoyalBlue, 3)
+        NeroPen = New Pen(System.Drawing.Color.Black, 3)
+        BluPen = New Pen(System.Drawing.Color.RoyalBlue, 3)
         gr.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
 
         lblScala1.BorderStyle = System.Windows.Forms.BorderStyle.None
@@ -130,7 +130,7 @@ Partial Friend Class frmPrincipale
                     End If
                 End If
 
-                gr.DrawLine(BluPen2, corrente, inizioy, corrente + 1, fineY)
+                gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
             Next
         End If
 
@@ -146,7 +146,7 @@ Partial Friend Class frmPrincipale
                     End If
                 End If
 
-                gr.DrawLine(BluPen2, corrente, inizioy, corrente + 1, fineY)
+                gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
             Next
         End If
 
@@ -164,7 +164,7 @@ Partial Friend Class frmPrincipale
                     End If
                 End If
 
-                gr.DrawLine(BluPen2, corrente, inizioy, corrente + 1, fineY)
+                gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
             Next
         End If
         If intScalaVolt = 3 Then
@@ -178,7 +178,7 @@ Partial Friend Class frmPrincipale
                         fineY = inizioy
                     End If
                 End If
-                gr.DrawLine(BluPen2, corrente, inizioy, corrente + 1, fineY)
+                gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
             Next
         End If
         ' The marker advances one slot per call and stops at UBound, so it never points past the
@@ -202,7 +202,7 @@ Partial Friend Class frmPrincipale
                     End If
                 End If
 
-                gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
+                gr.DrawLine(NeroPen, corrente, inizioy, corrente + 1, fineY)
             Next
         End If
 
@@ -218,7 +218,7 @@ Partial Friend Class frmPrincipale
                     End If
                 End If
 
-                gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
+                gr.DrawLine(NeroPen, corrente, inizioy, corrente + 1, fineY)
             Next
         End If
 
@@ -234,7 +234,7 @@ Partial Friend Class frmPrincipale
                     End If
                 End If
 
-                gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
+                gr.DrawLine(NeroPen, corrente, inizioy, corrente + 1, fineY)
             Next
         End If
         
@@ -249,7 +249,7 @@ Partial Friend Class frmPrincipale
                         fineY = inizioy
                     End If
                 End If
-                gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
+                gr.DrawLine(NeroPen, corrente, inizioy, corrente + 1, fineY)
             Next
         End If
 
@@ -264,8 +264,8 @@ Partial Friend Class frmPrincipale
 
         gr.Dispose()
         pGray1.Dispose()
+        NeroPen.Dispose()
         BluPen.Dispose()
-        BluPen2.Dispose()
         If picGrafico1.Image IsNot Nothing Then picGrafico1.Image.Dispose()
         picGrafico1.Image = bm
         picGrafico1.Refresh()
@@ -358,8 +358,8 @@ Partial Friend Class frmPrincipale
         Dim inizioy As Integer
         Dim fineY As Integer
         Dim pGray2 As Pen
+        Dim NeroPen As Pen
         Dim BluPen As Pen
-        Dim BluPen2 As Pen
 
 
         PicWidth = picGrafico2.Width
@@ -369,8 +369,8 @@ Partial Friend Class frmPrincipale
         gr = Graphics.FromImage(bm)
 
         pGray2 = New Pen(System.Drawing.Color.Gray, 1)
-        BluPen = New Pen(System.Drawing.Color.Black, 3)
-        BluPen2 = New Pen(System.Drawing.Color.RoyalBlue, 3)
+        NeroPen = New Pen(System.Drawing.Color.Black, 3)
+        BluPen = New Pen(System.Drawing.Color.RoyalBlue, 3)
 
         gr.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
 
@@ -424,7 +424,7 @@ Partial Friend Class frmPrincipale
                 End If
             End If
 
-            gr.DrawLine(BluPen2, corrente, inizioy, corrente + 1, fineY)
+            gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
         Next
         If StartGraf2Ref > 0 And StartGraf2Ref < UBound(udtGrafico2) Then
             StartGraf2Ref = StartGraf2Ref + 1
@@ -446,7 +446,7 @@ Partial Friend Class frmPrincipale
                 End If
             End If
 
-            gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
+            gr.DrawLine(NeroPen, corrente, inizioy, corrente + 1, fineY)
         Next
         If StartGraf2 > 0 And StartGraf2 < UBound(udtGrafico2) Then
             StartGraf2 = StartGraf2 + 1
@@ -456,8 +456,8 @@ Partial Friend Class frmPrincipale
 
         gr.Dispose()
         pGray2.Dispose()
+        NeroPen.Dispose()
         BluPen.Dispose()
-        BluPen2.Dispose()
         If picGrafico2.Image IsNot Nothing Then picGrafico2.Image.Dispose()
         picGrafico2.Image = bm
         picGrafico2.Refresh()
@@ -473,8 +473,8 @@ Partial Friend Class frmPrincipale
         Dim inizioy As Integer
         Dim fineY As Integer
         Dim pGray3 As Pen
+        Dim NeroPen As Pen
         Dim BluPen As Pen
-        Dim BluPen2 As Pen
 
 
         PicWidth = picGrafico3.Width
@@ -484,8 +484,8 @@ Partial Friend Class frmPrincipale
         gr = Graphics.FromImage(bm)
 
         pGray3 = New Pen(System.Drawing.Color.Gray, 1)
-        BluPen = New Pen(System.Drawing.Color.Black, 3)
-        BluPen2 = New Pen(System.Drawing.Color.RoyalBlue, 3)
+        NeroPen = New Pen(System.Drawing.Color.Black, 3)
+        BluPen = New Pen(System.Drawing.Color.RoyalBlue, 3)
         gr.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
 
         lblScala3.BorderStyle = System.Windows.Forms.BorderStyle.None
@@ -546,7 +546,7 @@ Partial Friend Class frmPrincipale
                 End If
             End If
 
-            gr.DrawLine(BluPen2, corrente, inizioy, corrente + 1, fineY)
+            gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
         Next
         If StartGraf3Ref > 0 And StartGraf3Ref < UBound(udtGrafico3) Then
             StartGraf3Ref = StartGraf3Ref + 1
@@ -574,7 +574,7 @@ Partial Friend Class frmPrincipale
                     fineY = inizioy
                 End If
             End If
-            gr.DrawLine(BluPen, corrente, inizioy, corrente + 1, fineY)
+            gr.DrawLine(NeroPen, corrente, inizioy, corrente + 1, fineY)
         Next
 
 
@@ -589,8 +589,8 @@ Partial Friend Class frmPrincipale
         ' FINE STAT CORRENTE
         gr.Dispose()
         pGray3.Dispose()
+        NeroPen.Dispose()
         BluPen.Dispose()
-        BluPen2.Dispose()
         If picGrafico3.Image IsNot Nothing Then picGrafico3.Image.Dispose()
         picGrafico3.Image = bm
         picGrafico3.Refresh()
