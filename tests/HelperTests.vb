@@ -1,7 +1,7 @@
 Imports System.IO
 Imports PTerminal
 
-''' <summary>Jobs 19-20: the file and serial helpers the jobs rest on.</summary>
+''' <summary>The file and serial helpers that the program rests on.</summary>
 Public Class HelperTests
     <Fact>
     Public Sub Crc16_OfAKnownModbusFrame()

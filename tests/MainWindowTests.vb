@@ -1,6 +1,6 @@
 Imports PTerminal
 
-''' <summary>Jobs 1-7: the main window, run from Sub Main against the regulator stand-in.</summary>
+''' <summary>The main window, run from Sub Main against the regulator stand-in.</summary>
 Public Class MainWindowTests
     <Fact>
     Public Sub Start_ShowsMainWindowAsNormalUser()
